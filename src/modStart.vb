@@ -1,5 +1,5 @@
 ''' <summary>The start: settings, licence state and database, the sign-in, then the main window.</summary>
-Module modStart
+Public Module modStart
 
     Public Sub Main()
         Try

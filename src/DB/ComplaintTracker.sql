@@ -109,3 +109,7 @@ INSERT INTO SystemSettingsChild (sscID, sspID, sscYesNo1) VALUES (1, 1, 1), (2, 
 
 INSERT INTO Employee (empID, empName, empIsActive, empLoginID, empPassword, profID, empNotifySMS, empNotifyEmail)
     VALUES (1, 'Administrator', 1, 'admin', 'admin', 1, 0, 0);
+
+INSERT INTO Product (prodID, prodName, prodType_usrcID, ProdIsActive) VALUES (1, 'Laser Printer', 3, 1);
+
+INSERT INTO Brand (bndID, bndName, bndIsActive) VALUES (1, 'Acme', 1);
