@@ -75,7 +75,8 @@ Public MustInherit Class ProgramTest
                                           lo_Said.Add(CStr(lo_Field.GetValue(lo_Form)))
                                           lo_Form.DialogResult = CType([Enum].Parse(GetType(DialogResult), CStr(lo_Answer)), DialogResult)
                                       ElseIf TypeOf lo_Answer Is Action(Of Form) Then
-                                          CType(lo_Answer, Action(Of Form))(lo_Form)
+                                          ' Later, so that this tick ends and the next ones answer what the action shows.
+                                          lo_Form.BeginInvoke(lo_Answer, lo_Form)
                                       ElseIf lo_Form.GetType() Is GetType(Form) Then
                                           lo_Said.Add(lo_Form.Controls.OfType(Of Label)().First().Text)
                                           lo_Form.Controls.OfType(Of TextBox)().First().Text = CStr(lo_Answer)
