@@ -11,9 +11,14 @@ Public Class frmParameter
         Me.Cursor = Cursors.WaitCursor
         Try
             Me.Icon = My.Resources.SD_Bg_2018
-            cboParaType.DisplayMember = "usrpName"
-            cboParaType.ValueMember = "usrpID"
-            cboParaType.DataSource = clsDataStore.Access.FillStatement("SELECT usrpID, usrpName FROM usrParent ORDER BY usrpName")
+            ' The types are held as eUsrParent values, so that a caller picks one by its enum value.
+            Dim lo_Types As New List(Of KeyValuePair(Of eUsrParent, String))
+            For Each lo_Row As DataRow In clsDataStore.Access.FillStatement("SELECT usrpID, usrpName FROM usrParent ORDER BY usrpName").Rows
+                lo_Types.Add(New KeyValuePair(Of eUsrParent, String)(CType(lo_Row("usrpID"), eUsrParent), CStr(lo_Row("usrpName"))))
+            Next
+            cboParaType.DisplayMember = "Value"
+            cboParaType.ValueMember = "Key"
+            cboParaType.DataSource = lo_Types
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ComplaintTracker")
         End Try
@@ -31,7 +36,7 @@ Public Class frmParameter
     ''' <summary>Lists the values of the chosen parameter type.</summary>
     Private Sub wp_Fill()
         If IsNothing(cboParaType.SelectedValue) Then Exit Sub
-        grdValues.DataSource = clsDataStore.Access.FillStatement("SELECT usrcName AS Name, usrcIsActive AS [Is Active] FROM usrChild WHERE usrpID = ? ORDER BY usrcName", cboParaType.SelectedValue)
+        grdValues.DataSource = clsDataStore.Access.FillStatement("SELECT usrcName AS Name, usrcIsActive AS [Is Active] FROM usrChild WHERE usrpID = ? ORDER BY usrcName", CInt(cboParaType.SelectedValue))
     End Sub
 
     Private Function wf_Isvalid() As Boolean
@@ -54,7 +59,7 @@ Public Class frmParameter
         Try
             If wf_Isvalid() Then
                 clsDataStore.Access.InsertStatement("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", _
-                    cboParaType.SelectedValue, Trim(txtName.Text), ClsValueParser.BooleanValue(chkIsActive.Checked))
+                    CInt(cboParaType.SelectedValue), Trim(txtName.Text), ClsValueParser.BooleanValue(chkIsActive.Checked))
                 MsgBox("Parameter Saved", MsgBoxStyle.Information, "ComplaintTracker")
                 wp_Fill()
                 wp_Clear()
