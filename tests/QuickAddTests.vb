@@ -60,12 +60,12 @@ Public Class QuickAddTests
 
     <Fact>
     Public Sub FiltersProductsByNameAndType()
-        clsDataStore.Access.UpdateStatement("INSERT INTO Product (prodName, prodType_usrcID) VALUES ('Photo Copier', 4), ('Inkjet Printer', 3)")
+        clsDataStore.Access.UpdateStatement("INSERT INTO Product (prodName, prodType_usrcID) VALUES ('Photo Copier', 21), ('Inkjet Printer', 20)")
         Dim lo_Form As frmConProdQuickAdd = Open()
         Assert.Equal({"Inkjet Printer", "Laser Printer", "Photo Copier"}, Products(lo_Form))
         lo_Form.tsbFilter.PerformClick()
         lo_Form.txtSProduct.Text = "er"
-        lo_Form.cboType.SelectedValue = 3L
+        lo_Form.cboType.SelectedValue = 20L
         lo_Form.btnFilter.PerformClick()
         Assert.Equal({"Inkjet Printer", "Laser Printer"}, Products(lo_Form))
         Assert.False(lo_Form.ultraFilter.Visible)

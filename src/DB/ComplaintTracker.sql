@@ -100,7 +100,7 @@ INSERT INTO ProfileRights (profID, modID, prCanAdd, prCanEdit, prCanDelete) VALU
 INSERT INTO usrParent (usrpID, usrpName) VALUES (5, 'Designation'), (9, 'Product Type');
 
 INSERT INTO usrChild (usrcID, usrpID, usrcName, usrcIsActive) VALUES
-    (1, 5, 'Engineer', 1), (2, 5, 'Supervisor', 1), (3, 9, 'Printer', 1), (4, 9, 'Copier', 1);
+    (10, 5, 'Engineer', 1), (11, 5, 'Supervisor', 1), (20, 9, 'Printer', 1), (21, 9, 'Copier', 1);
 
 INSERT INTO sysChild (syscID, syspID, syscName) VALUES
     (1, 2, 'All Customers'), (2, 2, 'Assigned Customers'), (3, 3, 'All Contracts'), (4, 3, 'Assigned Contracts');
@@ -110,6 +110,6 @@ INSERT INTO SystemSettingsChild (sscID, sspID, sscYesNo1) VALUES (1, 1, 1), (2, 
 INSERT INTO Employee (empID, empName, empIsActive, empLoginID, empPassword, profID, empNotifySMS, empNotifyEmail)
     VALUES (1, 'Administrator', 1, 'admin', 'admin', 1, 0, 0);
 
-INSERT INTO Product (prodID, prodName, prodType_usrcID, ProdIsActive) VALUES (1, 'Laser Printer', 3, 1);
+INSERT INTO Product (prodID, prodName, prodType_usrcID, ProdIsActive) VALUES (1, 'Laser Printer', 20, 1);
 
 INSERT INTO Brand (bndID, bndName, bndIsActive) VALUES (1, 'Acme', 1);
