@@ -15,11 +15,15 @@ Namespace Infragistics.Win.UltraWinToolbars
             End Set
         End Property
 
+        Private wb_Enabled As Boolean = True
+
+        ' The tool's own state, whatever the state of the window that shows it.
         Public Property Enabled As Boolean
             Get
-                Return wo_Item.Enabled
+                Return wb_Enabled
             End Get
             Set(ByVal value As Boolean)
+                wb_Enabled = value
                 wo_Item.Enabled = value
             End Set
         End Property

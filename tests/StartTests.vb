@@ -21,10 +21,18 @@ Public Class StartTests
         Assert.Equal({"frmEmployee", "frmDash_Org_Lite", "frmParameter", "frmProfileRights", "frmProduct", "frmBrand"}, ow_Main.MdiChildren.Select(Function(f) f.Name))
         Assert.Same(objfrmEmployee, ow_Main.MdiChildren(0))
 
-        ' Profile 3 holds rights on the dashboard, products and brands only.
+        ' Profile 3 holds rights on the dashboard and products only.
         clsDataStore.Access.InsertStatement("INSERT INTO Employee (empName, empLoginID, empPassword, profID) VALUES ('Clerk', 'clerk', 'pw', 3)")
         SignIn("clerk", "pw")
-        Assert.Equal({False, True, False, False, True, True}, {"mnuEmployee", "mnuDashboard", "mnuParameter", "mnuProfile", "mnuProduct", "mnuBrand"}.Select(Function(k) MenuItem(k).Enabled))
+        Assert.Equal({False, True, False, False, True, False}, {"mnuEmployee", "mnuDashboard", "mnuParameter", "mnuProfile", "mnuProduct", "mnuBrand"}.Select(Function(k) MenuItem(k).Enabled))
+        ' The quick add's Add buttons follow the menu, also while it is a modal dialog over the main window.
+        Dim lo_Buttons As New List(Of Boolean)
+        Answer(Sub() Call New frmConProdQuickAdd With {.ContractProduct = New DataTable}.ShowDialog(),
+               New Action(Of Form)(Sub(f)
+                                       lo_Buttons.AddRange({CType(f, frmConProdQuickAdd).btnAddProduct.Enabled, CType(f, frmConProdQuickAdd).btnAddBrand.Enabled})
+                                       f.Close()
+                                   End Sub))
+        Assert.Equal({True, False}, lo_Buttons)
     End Sub
 
 End Class

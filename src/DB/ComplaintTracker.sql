@@ -95,7 +95,7 @@ INSERT INTO Profile (profID, profName) VALUES (1, 'Administrator'), (2, 'Manager
 INSERT INTO ProfileRights (profID, modID, prCanAdd, prCanEdit, prCanDelete) VALUES
     (1, 1, 1, 1, 1), (1, 2, 1, 1, 1), (1, 3, 1, 1, 1), (1, 4, 1, 1, 1), (1, 5, 1, 1, 1), (1, 6, 1, 1, 1),
     (2, 1, 1, 1, 0), (2, 2, 1, 1, 0), (2, 3, 1, 1, 0), (2, 5, 1, 1, 0), (2, 6, 1, 1, 0),
-    (3, 2, 0, 1, 0), (3, 5, 1, 0, 0), (3, 6, 1, 0, 0);
+    (3, 2, 0, 1, 0), (3, 5, 1, 0, 0);
 
 INSERT INTO usrParent (usrpID, usrpName) VALUES (5, 'Designation'), (9, 'Product Type');
 
