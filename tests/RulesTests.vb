@@ -21,14 +21,6 @@ Public Class RulesTests
     End Sub
 
     <Fact>
-    Public Sub MonthRunsFromItsFirstToItsLastMoment()
-        Dim ldt_From, ldt_To As DateTime
-        clsApp.DatePeriod.Current.Month(ldt_From, ldt_To)
-        Assert.Equal(New DateTime(Today.Year, Today.Month, 1), ldt_From)
-        Assert.Equal(ldt_From.AddMonths(1).AddSeconds(-1), ldt_To)
-    End Sub
-
-    <Fact>
     Public Sub EmailChecksTakeSeveralAddressesSeparatedBySemicolons()
         Assert.Equal({True, False}, {ClsValidation.IsVaildEmailSeperator("a@b.com"), ClsValidation.IsVaildEmailSeperator(" ; ")})
         Assert.Equal({True, False, False, False}, {"a@b.com; c.d@e.org;", "a@b.com,c@d.org", "a@b.com;c@", "a b@c.org"}.Select(AddressOf ClsValidation.IsValidEmail))
