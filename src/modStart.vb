@@ -7,8 +7,13 @@ Public Module modStart
             sl_ApplicationPath = Application.StartupPath
             wp_StartUp()
 
-            ' Cancel in the sign-in window ends the program.
-            If New frmLogin().ShowDialog() = DialogResult.OK Then
+            ' Cancel in the sign-in window ends the program. The sign-in window is disposed before
+            ' the main window runs.
+            Dim le_Result As DialogResult
+            Using lo_Login As New frmLogin
+                le_Result = lo_Login.ShowDialog()
+            End Using
+            If le_Result = DialogResult.OK Then
                 ow_Main = New frmMain
                 Application.Run(ow_Main)
             End If
