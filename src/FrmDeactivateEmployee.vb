@@ -43,6 +43,7 @@ Public Class FrmDeactivateEmployee
                 lo_Transfer.UpdateStatement("UPDATE Service SET svrAssignedTo_empID = ? WHERE svrAssignedTo_empID = ? AND svrClosedBy_empID = 0", cboEmployee.SelectedValue, EmployeeID)
                 lo_Transfer.UpdateStatement("UPDATE Employee SET empIsActive = ? WHERE empID = ?", ClsValueParser.BooleanValue(False), EmployeeID)
                 lo_Transfer.CommitTransaction()
+                If ObjectForm.objfrmEmployee IsNot Nothing Then ObjectForm.objfrmEmployee.wp_fillgrdEmployee()
                 MsgBox("Selected Employee Deactivated" & vbCrLf & "Open complaints and service calls transferred to " & cboEmployee.Text, MsgBoxStyle.Information, "ComplaintTracker")
                 Me.Close()
             End If

@@ -32,6 +32,7 @@ Public Class DeactivateTransferTests
         Assert.StartsWith("Selected Employee Deactivated", lo_Said.Single())
         Assert.Null(ObjectForm.objfrmDeactivateEmployee)
         Assert.Equal(False, Sql("SELECT empIsActive FROM Employee WHERE empID = ?", ll_Ann))
+        Assert.DoesNotContain(lo_Employees.grdEmployee.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells(1).Value) = "Ann")
         Assert.Equal({1L, ll_Ann}, {Sql("SELECT compAssignedTo_empId FROM Complaint WHERE compCloseBy_empID = 0"), Sql("SELECT compAssignedTo_empId FROM Complaint WHERE compCloseBy_empID = 1")})
         Assert.Equal({1L, ll_Ann}, {Sql("SELECT svrAssignedTo_empID FROM Service WHERE svrClosedBy_empID = 0"), Sql("SELECT svrAssignedTo_empID FROM Service WHERE svrClosedBy_empID = 1")})
     End Sub
