@@ -271,7 +271,7 @@ Partial Public Class frmEmployee
                         Me.cboProfile.Enabled = False
                         Me.btnDelete.Enabled = False
                     Else
-                        Me.btnDelete.Enabled = True
+                        Me.btnDelete.Enabled = (gl_EmpID = -1 Or wo_ModuleRights.canDelete)
                     End If
                 End If
             Else

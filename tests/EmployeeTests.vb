@@ -106,13 +106,20 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
-    Public Sub DeleteIsRefusedWhileTheEmployeeIsInUse()
+    Public Sub DeleteIsRefusedWhileTheEmployeeIsInUseOrTheProfileHasNoDeleteRight()
         Dim ll_EmpID As Long = AddEmployee("Ann")
         clsDataStore.Access.InsertStatement("INSERT INTO WorkDone (empID) VALUES (?)", ll_EmpID)
         Dim lo_Form As frmEmployee = OpenEmployees()
         Pick(lo_Form, "Ann")
         Assert.StartsWith("Could not delete Employee", Answer(Sub() lo_Form.btnDelete.PerformClick(), "Yes", "OK")(1))
         Assert.Equal({"Administrator", "Ann"}, Names(lo_Form))
+
+        ' A Manager may add and edit employees but not delete them.
+        clsDataStore.Access.InsertStatement("INSERT INTO Employee (empName, empLoginID, empPassword, profID) VALUES ('Max', 'max', 'pw', 2)")
+        SignIn("max", "pw")
+        lo_Form = OpenEmployees()
+        Pick(lo_Form, "Ann")
+        Assert.False(lo_Form.btnDelete.Enabled)
     End Sub
 
     <Fact>
