@@ -37,6 +37,24 @@ Public Module BasCommon
         Return as_Text.IndexOfAny("'*[]".ToCharArray()) >= 0
     End Function
 
+    ''' <summary>
+    ''' A password as it is stored: a salt and the password's PBKDF2 (SHA-256) hash, both Base64, joined
+    ''' by $. A new salt is made unless the stored one is given.
+    ''' </summary>
+    Public Function gf_HashPassword(ByVal as_Password As String, Optional ByVal as_Salt As String = "") As String
+        Dim lb_Salt() As Byte = If(as_Salt = "", New Security.Cryptography.Rfc2898DeriveBytes(as_Password, 16).Salt, Convert.FromBase64String(as_Salt))
+        Using lo_Hash As New Security.Cryptography.Rfc2898DeriveBytes(as_Password, lb_Salt, 10000, Security.Cryptography.HashAlgorithmName.SHA256)
+            Return Convert.ToBase64String(lb_Salt) & "$" & Convert.ToBase64String(lo_Hash.GetBytes(32))
+        End Using
+    End Function
+
+    ''' <summary>True when the password fits the stored one; one stored before hashing is compared as it stands.</summary>
+    Public Function gf_IsPassword(ByVal as_Password As String, ByVal as_Stored As String) As Boolean
+        Dim ls_Parts() As String = as_Stored.Split("$"c)
+        If ls_Parts.Length = 2 AndAlso ls_Parts(0).Length = 24 AndAlso ls_Parts(1).Length = 44 Then Return gf_HashPassword(as_Password, ls_Parts(0)) = as_Stored
+        Return as_Password = as_Stored
+    End Function
+
     ''' <summary>Drops the row whose ID is al_ID from a search field list.</summary>
     Public Sub gp_RemoveRow_SearchCombo(ByVal ao_Table As DataTable, ByVal al_ID As Long)
         For Each lo_Row As DataRow In ao_Table.Select("ID = '" & al_ID & "'")

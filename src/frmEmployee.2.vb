@@ -181,7 +181,7 @@ Partial Public Class frmEmployee
             If Trim(txtPassword.Text) = "" Then
                 sPassword = ""
             Else
-                sPassword = Trim(txtPassword.Text.Replace("'", "''"))
+                sPassword = gf_HashPassword(Trim(txtPassword.Text))
             End If
 
 

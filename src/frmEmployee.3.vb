@@ -61,8 +61,11 @@ Partial Public Class frmEmployee
             Dim ls_Password As String
             If Trim(txtPassword.Text) = "" Then
                 ls_Password = ""
-            Else
+            ElseIf txtPassword.Text = CStr(clsDataStore.Access.GetSingleValue("SELECT empPassword FROM Employee WHERE empID = ?", Me.wl_EmpID)) Then
+                ' The password that wp_Retrieve showed is kept as it is stored.
                 ls_Password = Trim(txtPassword.Text.Replace("'", "''"))
+            Else
+                ls_Password = gf_HashPassword(Trim(txtPassword.Text))
             End If
 
             Dim ll_HideAssign As Long

@@ -7,8 +7,11 @@ Public Class frmLogin
             If Trim(txtLogin.Text) = "" Or Trim(txtPassword.Text) = "" Then
                 MsgBox("Please enter Login Name and Password", MsgBoxStyle.Exclamation, "ComplaintTracker")
             Else
-                Dim lo_EmpID As Object = clsDataStore.Access.GetSingleValue("SELECT empID FROM Employee WHERE empLoginID = ? AND empPassword = ? AND empIsActive = ?", _
-                    Trim(txtLogin.Text), Trim(txtPassword.Text), ClsValueParser.BooleanValue(True))
+                Dim lo_EmpID As Object = Nothing
+                For Each lo_Row As DataRow In clsDataStore.Access.FillStatement("SELECT empID, empPassword FROM Employee WHERE empLoginID = ? AND empIsActive = ?", _
+                    Trim(txtLogin.Text), ClsValueParser.BooleanValue(True)).Rows
+                    If gf_IsPassword(Trim(txtPassword.Text), lo_Row("empPassword") & "") Then lo_EmpID = lo_Row("empID")
+                Next
                 If IsNothing(lo_EmpID) Then
                     MsgBox("Invalid Login Name or Password", MsgBoxStyle.Critical, "ComplaintTracker")
                     txtPassword.Focus()

@@ -54,6 +54,10 @@ Public Class EmployeeTests
         Assert.Equal({"Employee Saved"}, Save(lo_Form))
         Assert.Equal("Robert", Sql("SELECT empName FROM Employee WHERE empLoginID = 'bob'"))
 
+        ' The password is stored hashed, and an edit that leaves it keeps it.
+        Assert.NotEqual("pw", Sql("SELECT empPassword FROM Employee WHERE empLoginID = 'bob'"))
+        Assert.Empty(SignIn("bob", "pw"))
+        lo_Form = OpenEmployees()
         Pick(lo_Form, "Robert")
         Assert.Equal({"Do you wish to Delete the selected Employee?", "Employee Deleted"}, Answer(Sub() lo_Form.btnDelete.PerformClick(), "Yes", "OK"))
         Assert.Equal({"Administrator"}, Names(lo_Form))
