@@ -241,7 +241,7 @@ Public Class frmReport
             End Select
 
             ' An empty formula keeps the selection stored in the report itself.
-            If sSelectionFormula.Length > 0 Then
+            If Len(sSelectionFormula) > 0 Then
                 sReport.RecordSelectionFormula = sSelectionFormula
             End If
 

@@ -17,6 +17,11 @@ Public Class ReportTests
                       "ff_rtName = 'O''Neil & Co'", "ff_rtAddress = '1 Hill Rd'", "ff_rtContact = '555'", "ff_rtTaxNumber = 'T-9'"}, lo_Shown(0).Split({vbCrLf, vbLf}, StringSplitOptions.None))
         ' A complaint slip has only the company name.
         Assert.EndsWith("CT_ComplaintSlip_Access.rpt" & Environment.NewLine & "Selection formula: {Complaint.compID} = 7" & Environment.NewLine & "ff_rtName = 'O''Neil & Co'", lo_Shown(1))
+
+        ' With no selection formula given, the report keeps its own.
+        Dim lo_Plain As New frmReport With {.ReportName = "CT_ComplaintSlip_Access.rpt", .pRtName = "Acme"}
+        Assert.Empty(Answer(Sub() lo_Plain.Show()))
+        Assert.EndsWith("Selection formula: " & Environment.NewLine & "ff_rtName = 'Acme'", lo_Plain.crvReport.Text)
     End Sub
 
 End Class
