@@ -267,7 +267,7 @@ Public Class frmConProdQuickAdd
                     lo_Row("cpPrice") = 0
                 Else
                     ' Rounded to two places, so "12.346" is stored as 12.35.
-                    lo_Row("cpPrice") = Math.Round(Val(txtPrice.Text), 2)
+                    lo_Row("cpPrice") = Math.Round(CDbl(txtPrice.Text), 2)
                 End If
 
                 If txtConfiguration.Text = "" Then

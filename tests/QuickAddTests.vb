@@ -25,7 +25,7 @@ Public Class QuickAddTests
         Dim lo_Form As frmConProdQuickAdd = Open()
         lo_Form.cboProduct.SelectedIndex = 0
         lo_Form.cboBrand.SelectedIndex = 0
-        lo_Form.txtPrice.Text = "12.346"
+        lo_Form.txtPrice.Text = "1,012.346"
         lo_Form.txtModel.Text = "O'Neil"
         lo_Form.txtQuantity.Text = "3"
         lo_Form.txtSerialPrefix.Text = "AB"
@@ -33,7 +33,7 @@ Public Class QuickAddTests
         lo_Form.txtSerialSuffix.Text = "X"
         lo_Form.btnOk.PerformClick()
         Assert.True(lo_Form.IsDisposed)
-        Assert.Equal({"Laser Printer Acme O''Neil 12.35 AB100X True", "Laser Printer Acme O''Neil 12.35 AB101X True", "Laser Printer Acme O''Neil 12.35 AB102X True"},
+        Assert.Equal({"Laser Printer Acme O''Neil 1012.35 AB100X True", "Laser Printer Acme O''Neil 1012.35 AB101X True", "Laser Printer Acme O''Neil 1012.35 AB102X True"},
             wo_Products.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r("prodName"), r("bndName"), r("cpModel"), r("cpPrice"), r("cpSerialNumber"), r("IsDirty"))))
     End Sub
 
