@@ -179,9 +179,9 @@ Public Class frmConProdQuickAdd
                 errProvider.SetError(txtQuantity, "")
             End If
 
-            ' This also rejects an empty quantity, since Val("") is 0. A negative quantity passes
-            ' this check, but the loop in wp_Add then runs zero times.
-            If Val(txtQuantity.Text) = 0 Then
+            ' This also rejects an empty quantity, since Val("") is 0, and a negative one or one that
+            ' CLng rounds to 0, for which the loop in wp_Add would add no row.
+            If CLng(Val(txtQuantity.Text)) <= 0 Then
                 errProvider.SetError(txtQuantity, "Please enter quantity greater than 0")
                 txtQuantity.Focus()
                 Return False
@@ -463,7 +463,7 @@ Public Class frmConProdQuickAdd
             ' With no type chosen, SelectedValue is Nothing, which compares as 0, so the type
             ' condition is skipped.
             If cboType.SelectedValue > 0 Then
-                lo_Conditions.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, cboType.SelectedValue, Nothing, True)
+                lo_Conditions.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboType.SelectedValue, Nothing, True)
             End If
 
             ls_Query = lo_Conditions.GetQuery

@@ -97,8 +97,9 @@ Partial Public Class frmEmployee
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ComplaintTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
-        Me.Cursor = Cursors.Arrow
     End Function
 
     Private Function wf_IsDuplicateLogin() As Long
@@ -116,6 +117,7 @@ Partial Public Class frmEmployee
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "wf_DuplicateNumber()")
+            Return -1
         Finally
             sqlStr = Nothing
         End Try

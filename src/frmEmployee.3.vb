@@ -17,7 +17,7 @@ Partial Public Class frmEmployee
         Dim ls_Phone As String
         Try
             If gt_ControlValidation.ct_ErrorCount > 0 Then
-                Exit Sub
+                Exit Try
             End If
 
             If Trim(txtName.Text) = "" Then

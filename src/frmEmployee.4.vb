@@ -576,11 +576,11 @@ Partial Public Class frmEmployee
 
             If txtSearchName.Text <> gs_BlankString Then
                 ' Quotes, asterisks and square brackets are rejected before any condition is
-                ' added. Return leaves the error icon on the box and runs no query.
+                ' added. Exit Try leaves the error icon on the box and runs no query.
                 If BasCommon.HasSpecialChr(txtSearchName.Text) Then
 
                     errProvider.SetError(txtSearchName, "Search criteria does not allow following characters:" & vbCrLf & "',*,[,]")
-                    Return
+                    Exit Try
                 Else
                     errProvider.SetError(txtSearchName, gs_BlankString)
                     ocb.Add("empName", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, txtSearchName.Text.Replace("'", "''"), Nothing, True)
@@ -592,7 +592,7 @@ Partial Public Class frmEmployee
             If (txtSearchValue.Text <> gs_BlankString) Then
                 If BasCommon.HasSpecialChr(txtSearchValue.Text) Then
                     errProvider.SetError(txtSearchValue, "A search string cannot contain any of the following characters:" & vbCrLf & "',*,[,]")
-                    Return
+                    Exit Try
                 Else
                     errProvider.SetError(txtSearchValue, gs_BlankString)
                     ' The field choice is 1 address, 2 telephone, 3 mobile, 4 email and 5 login.
