@@ -42,9 +42,10 @@ Public Module BasCommon
     ''' by $. A new salt is made unless the stored one is given.
     ''' </summary>
     Public Function gf_HashPassword(ByVal as_Password As String, Optional ByVal as_Salt As String = "") As String
-        Dim lb_Salt() As Byte = If(as_Salt = "", New Security.Cryptography.Rfc2898DeriveBytes(as_Password, 16).Salt, Convert.FromBase64String(as_Salt))
-        Using lo_Hash As New Security.Cryptography.Rfc2898DeriveBytes(as_Password, lb_Salt, 10000, Security.Cryptography.HashAlgorithmName.SHA256)
-            Return Convert.ToBase64String(lb_Salt) & "$" & Convert.ToBase64String(lo_Hash.GetBytes(32))
+        Using lo_Hash As Security.Cryptography.Rfc2898DeriveBytes = If(as_Salt = "",
+                New Security.Cryptography.Rfc2898DeriveBytes(as_Password, 16, 10000, Security.Cryptography.HashAlgorithmName.SHA256),
+                New Security.Cryptography.Rfc2898DeriveBytes(as_Password, Convert.FromBase64String(as_Salt), 10000, Security.Cryptography.HashAlgorithmName.SHA256))
+            Return Convert.ToBase64String(lo_Hash.Salt) & "$" & Convert.ToBase64String(lo_Hash.GetBytes(32))
         End Using
     End Function
 
