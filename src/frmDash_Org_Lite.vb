@@ -43,22 +43,22 @@ Public Class frmDash_Org_Lite
 			Dim objQuery As New ClsConditionBuilder
 			Dim dtFromDate As DateTime
 			Dim dtToDate As DateTime
-			Dim m_strQuery As String
+			Dim strQuery As String
 
 			' The month bounds come back through the two ByRef dates, so they must be read only
 			' after this call.
 			Call clsApp.DatePeriod.Current.Month(dtFromDate, dtToDate)
-			m_strQuery = "SELECT COUNT(compID) " & _
+			strQuery = "SELECT COUNT(compID) " & _
 						   "FROM Complaint "
 
-			objQuery.BaseQuery = m_strQuery
+			objQuery.BaseQuery = strQuery
 
 			objQuery.Add("compDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtFromDate, dtToDate, True)
 
-			m_strQuery = objQuery.GetQuery()
+			strQuery = objQuery.GetQuery()
 
 
-			NewValue = clsDataStore.Access.GetSingleValue(m_strQuery)
+			NewValue = clsDataStore.Access.GetSingleValue(strQuery)
 			objQuery = Nothing
 
 			lblNewComplaints.Text = NewValue
@@ -80,18 +80,18 @@ Public Class frmDash_Org_Lite
 			Dim ActiveValue As Long
 
 			Dim objQuery As New ClsConditionBuilder
-			Dim m_strQuery As String
+			Dim strQuery As String
 
-			m_strQuery = "SELECT COUNT(compID) " & _
+			strQuery = "SELECT COUNT(compID) " & _
 						"FROM Complaint WHERE compCloseDate IS NULL "
 
-			objQuery.BaseQuery = m_strQuery
+			objQuery.BaseQuery = strQuery
 
 
-			m_strQuery = objQuery.GetQuery()
+			strQuery = objQuery.GetQuery()
 
 
-			ActiveValue = clsDataStore.Access.GetSingleValue(m_strQuery)
+			ActiveValue = clsDataStore.Access.GetSingleValue(strQuery)
 			objQuery = Nothing
 
 
@@ -107,31 +107,31 @@ Public Class frmDash_Org_Lite
 		Me.Cursor = Cursors.WaitCursor
 		Try
 
-			Dim NewValue As Long
+			Dim CloseValue As Long
 			'Month
 
 			Dim objQuery As New ClsConditionBuilder
 			Dim dtFromDate As DateTime
 			Dim dtToDate As DateTime
-			Dim m_strQuery As String
+			Dim strQuery As String
 
 			Call clsApp.DatePeriod.Current.Month(dtFromDate, dtToDate)
-			m_strQuery = "SELECT COUNT(compID) " & _
+			strQuery = "SELECT COUNT(compID) " & _
 						   "FROM Complaint "
 
-			objQuery.BaseQuery = m_strQuery
+			objQuery.BaseQuery = strQuery
 
 			' Uses the same month window as the New count, but on the close date. A complaint
 			' logged last month and closed this month counts here and not under New.
 			objQuery.Add("compCloseDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtFromDate, dtToDate, True)
 
-			m_strQuery = objQuery.GetQuery()
+			strQuery = objQuery.GetQuery()
 
 
-			NewValue = clsDataStore.Access.GetSingleValue(m_strQuery)
+			CloseValue = clsDataStore.Access.GetSingleValue(strQuery)
 			objQuery = Nothing
 
-			lblCloseComplaints.Text = NewValue
+			lblCloseComplaints.Text = CloseValue
 
 		Catch ex As Exception
 			MsgBox(ex.Message, MsgBoxStyle.Critical, "ComplaintTracker")
@@ -141,19 +141,19 @@ Public Class frmDash_Org_Lite
 
 	Private Sub wp_Fill_GridPerformance()
 		Me.Cursor = Cursors.WaitCursor
-		Dim m_strQuery As String
+		Dim strQuery As String
 		Try
 
             ' Only complaints that have been assigned and not yet closed are counted. The LEFT
             ' JOIN keeps complaints whose assignee has no Employee row, and those show under an
             ' empty name.
-            m_strQuery = " SELECT " & ClsFieldParser.FieldIsNull("emp.empName", "") & " as [Employee], Count(com.compID) AS [Nos] " & _
+            strQuery = " SELECT " & ClsFieldParser.FieldIsNull("emp.empName", "") & " as [Employee], Count(com.compID) AS [Nos] " & _
                             " FROM Complaint com LEFT JOIN Employee emp ON emp.empID=com.compAssignedTo_empId " & _
                             " WHERE com.compCloseDate IS NULL AND com.compAssignedDate IS NOT NULL " & _
                             " group by empName ORDER BY COUNT(com.compID) DESC"
 			' The band and its columns exist only after binding, so the widths and fonts below
 			' must be set after this line.
-			grdEmpPendingComplaints.DataSource = clsDataStore.Access.FillStatement(m_strQuery)
+			grdEmpPendingComplaints.DataSource = clsDataStore.Access.FillStatement(strQuery)
 
 			' Columns are found by position: 0 is Employee and 1 is Nos, in the order of the
 			' SELECT list.

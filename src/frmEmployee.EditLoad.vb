@@ -75,11 +75,11 @@ Partial Public Class frmEmployee
                 ll_HideAssign = 0
             End If
 
-            Dim ll_profile As String
+            Dim ls_Profile As String
             If IsNothing(cboProfile.SelectedValue) = True Then
-                ll_profile = CStr(0)
+                ls_Profile = CStr(0)
             Else
-                ll_profile = CStr(cboProfile.SelectedValue)
+                ls_Profile = CStr(cboProfile.SelectedValue)
             End If
 
             Dim lb_NotifySMS As Boolean = chkEmpSMS.CheckState
@@ -103,7 +103,7 @@ Partial Public Class frmEmployee
             If chkLogin.Checked = False Then
                 ls_Login = ""
                 ls_Password = ""
-                ll_profile = CStr(0)
+                ls_Profile = CStr(0)
             End If
 
             ls_sql = "UPDATE Employee SET empName='" & ls_Name & "'," &
@@ -114,7 +114,7 @@ Partial Public Class frmEmployee
                     "empIsActive='" & CInt(chkIsActive.CheckState) & "'," &
                     "empLoginID='" & ls_Login & "'," &
                     "empPassword='" & ls_Password & "'," &
-                    " profID=" & ll_profile & "," &
+                    " profID=" & ls_Profile & "," &
                     " empNotifySMS = " & ClsValueParser.BooleanValue(lb_NotifySMS) & "," &
                     " empNotifyEmail = " & ClsValueParser.BooleanValue(lb_NotifyEmail) & "," &
                     " empMobileNo= '" & ls_MobileNo & "'," &

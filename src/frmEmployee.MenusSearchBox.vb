@@ -7,7 +7,7 @@ Partial Public Class frmEmployee
     ''' This is the grab point inside the search box, set on a left-button MouseDown and read while
     ''' dragging.
     ''' </summary>
-    Private ll_mloc As New Point
+    Private ptSearchBox As New Point
     Dim wb_Reload_ShowCustomer As Boolean = False
     Dim wb_Reload_ShowContract As Boolean = False
 
@@ -86,7 +86,7 @@ Partial Public Class frmEmployee
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 ' This records where the box was grabbed, relative to the box. Only the left
                 ' button starts a drag, and MouseMove checks the same button.
-                ll_mloc = e.Location
+                ptSearchBox = e.Location
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ComplaintTracker")
@@ -101,9 +101,9 @@ Partial Public Class frmEmployee
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 ' The box moves by the mouse's offset from the grab point, so that point stays
                 ' under the cursor. For example, grabbed at (20,10) with the mouse now at (25,14),
-                ' the box moves by (5,4). ll_mloc is not updated here because e.Location is
+                ' the box moves by (5,4). ptSearchBox is not updated here because e.Location is
                 ' measured from the box, which has already moved with it.
-                uegbSearchBox.Location = uegbSearchBox.Location + (e.Location - ll_mloc)
+                uegbSearchBox.Location = uegbSearchBox.Location + (e.Location - ptSearchBox)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ComplaintTracker")
@@ -320,7 +320,7 @@ Partial Public Class frmEmployee
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmpID.Click
+    Private Sub btnEmpID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmpID.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             ' This shows 0 when no employee is selected.
