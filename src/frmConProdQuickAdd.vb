@@ -482,7 +482,7 @@ Public Class frmConProdQuickAdd
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ls_Query As String
-            ls_Query = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 9 & _
+            ls_Query = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.ProductType & _
                 " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                 "  ORDER BY usrcName"
             cboType.DataSource = clsDataStore.Access.FillStatement(ls_Query)

@@ -222,7 +222,7 @@ Partial Public Class frmEmployee
             End If
 
             Dim strInsert As String = "INSERT INTO Employee(empName,empAddress,empEMail,empTelePhone,empDesignation_usrcID,empIsActive,empLoginID,empPassword,profID,empNotifySMS,empNotifyEmail,empMobileNo,empShowCustomer_syscID, empShowContract_syscID) VALUES('" & sFullName & "','" & sAddress & "','" & sEmail & "','" & sTeleNo & "'," & iHideAssign & ",'" & chkIsActive.CheckState & "','" & sLoginID & "', '" & sPassword & "'," & "" & sProfID & "," & ClsValueParser.BooleanValue(blnEmpSMS) & "," & ClsValueParser.BooleanValue(blnEmpMAIL) & ",'" & sMobileNo & "'," & lngCustomerID & "," & lngContractID & ")"
-            Dim lngEmployeeID As Long = clsDataStore.Access.InsertStatement(strInsert)
+            clsDataStore.Access.InsertStatement(strInsert)
             MsgBox("Employee Saved", MsgBoxStyle.Information, "ComplaintTracker")
             wp_fill()
 

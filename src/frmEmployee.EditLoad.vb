@@ -145,7 +145,7 @@ Partial Public Class frmEmployee
     Public Sub wp_Retrieve() Implements IMaster.wp_Retrieve
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim dt As New DataTable
+            Dim dt As DataTable
             If gl_EmpID = -1 Then
                 Me.btnNew.Enabled = True
                 Me.btnSave.Enabled = True
@@ -344,7 +344,7 @@ Partial Public Class frmEmployee
 
         Try
             If e.KeyValue = Keys.Escape Then
-                Dim ll_res As Long = MsgBox("Do you wish to close the window ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo, MsgBoxStyle), "ComplaintTracker")
+                Dim ll_res As Long = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ComplaintTracker")
                 If ll_res = MsgBoxResult.Yes Then
                     Call wp_Close()
                 End If

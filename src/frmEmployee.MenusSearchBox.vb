@@ -185,7 +185,7 @@ Partial Public Class frmEmployee
         Try
             ' Only active rows are listed, sorted by name. ClsValueParser renders True in the form
             ' the query expects.
-            Dim ls_sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 5 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            Dim ls_sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Designation & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"

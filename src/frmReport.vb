@@ -152,7 +152,6 @@ Public Class frmReport
         Dim i As Integer, p As Integer
 
         Dim pv As New ParameterDiscreteValue
-        Dim rptDoc As New ReportDocument
         Dim CV As ParameterValues
         Dim atParam As String()
         Dim RptPath As String = ""
