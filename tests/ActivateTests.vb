@@ -1,4 +1,4 @@
-''' <summary>Job 3: activating inactive employees, behind the licence check.</summary>
+''' <summary>Activating inactive employees, behind the licence check.</summary>
 Public Class ActivateTests
     Inherits ProgramTest
 

@@ -1,4 +1,4 @@
-''' <summary>Job 5: the organisation dashboard's counts and pending complaints per employee.</summary>
+''' <summary>The organisation dashboard's counts and pending complaints per employee.</summary>
 Public Class DashboardTests
     Inherits ProgramTest
 

@@ -1,4 +1,4 @@
-''' <summary>Job 4: deactivating an employee and moving their open work to another.</summary>
+''' <summary>Deactivating an employee and moving their open work to another.</summary>
 Public Class DeactivateTransferTests
     Inherits ProgramTest
 

@@ -1,4 +1,4 @@
-''' <summary>Job 2: the employee window, and the rules its adding, editing, deleting and searching rest on.</summary>
+''' <summary>The employee window, and the rules its adding, editing, deleting and searching rest on.</summary>
 Public Class EmployeeTests
     Inherits ProgramTest
 

@@ -1,4 +1,4 @@
-''' <summary>Job 6: the quick add of contract products, as the program's contract screen uses it.</summary>
+''' <summary>The quick add of contract products, as the program's contract screen uses it.</summary>
 Public Class QuickAddTests
     Inherits ProgramTest
 

@@ -1,4 +1,4 @@
-''' <summary>Job 7: the report window hands its report, formula and company fields to the report engine.</summary>
+''' <summary>The report window hands its report, formula and company fields to the report engine.</summary>
 Public Class ReportTests
     Inherits ProgramTest
 

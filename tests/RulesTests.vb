@@ -1,4 +1,4 @@
-''' <summary>The rules that the jobs rest on: conditions, checks of input, search lists and settings.</summary>
+''' <summary>The rules that the windows rest on: conditions, checks of input, search lists and settings.</summary>
 Public Class RulesTests
 
     Private Function Built(ByVal as_Base As String, ByVal ParamArray ao_Adds() As Action(Of ClsConditionBuilder)) As String

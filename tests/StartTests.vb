@@ -1,4 +1,4 @@
-''' <summary>Job 1: the sign-in and the main window's menu.</summary>
+''' <summary>The sign-in and the main window's menu.</summary>
 Public Class StartTests
     Inherits ProgramTest
 

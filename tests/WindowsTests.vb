@@ -1,4 +1,4 @@
-''' <summary>Job 8: the windows that the employee window and the quick add open, and where their additions show.</summary>
+''' <summary>The windows that the employee window and the quick add open, and where their additions show.</summary>
 Public Class WindowsTests
     Inherits ProgramTest
 
